@@ -122,7 +122,7 @@ Partial Public Class FormMain
                         LabelsSpaceBetween = 25
                         ' Two characters cover positions up to 80, and Trim drops mask padding
                         ' before the text converts to a number.
-                        TempString = Left(MaskedTextBoxInchesFromTop.Text, 2)
+                        TempString = Strings.Left(MaskedTextBoxInchesFromTop.Text, 2)
                         TempString2 = Trim(TempString)
                         LabelNumber = TempString2
                         ' Row-major position. For example, label 6 with 4 columns gives row 1 + 5
@@ -165,7 +165,7 @@ Partial Public Class FormMain
                         LabelWidthInPixels = 175
                         LabelRows = 20
                         LabelsSpaceBetween = 25
-                        TempString = Left(MaskedTextBoxInchesFromTop.Text, 2)
+                        TempString = Strings.Left(MaskedTextBoxInchesFromTop.Text, 2)
                         TempString2 = Trim(TempString)
                         LabelNumber = TempString2
                         ' Column-major position. For example, label 23 with 20 rows gives column 1
@@ -202,7 +202,7 @@ Partial Public Class FormMain
                         LabelWidthInPixels = 265
                         LabelColumns = 3
                         LabelsSpaceBetween = 10
-                        TempString = Left(MaskedTextBoxInchesFromTop.Text, 2)
+                        TempString = Strings.Left(MaskedTextBoxInchesFromTop.Text, 2)
                         TempString2 = Trim(TempString)
                         LabelNumber = TempString2
                         ' For example, label 7 with 3 columns gives row 3 and column 1.
@@ -238,7 +238,7 @@ Partial Public Class FormMain
                         LabelWidthInPixels = 265
                         LabelRows = 10
                         LabelsSpaceBetween = 10
-                        TempString = Left(MaskedTextBoxInchesFromTop.Text, 2)
+                        TempString = Strings.Left(MaskedTextBoxInchesFromTop.Text, 2)
                         TempString2 = Trim(TempString)
                         LabelNumber = TempString2
                         ' For example, label 12 with 10 rows gives column 2 and row 2.
@@ -408,7 +408,7 @@ Partial Public Class FormMain
                         LabelWidthInPixels = 175
                         LabelColumns = 4
                         LabelsSpaceBetween = 25
-                        TempString = Left(MaskedTextBoxInchesFromTop.Text, 2)
+                        TempString = Strings.Left(MaskedTextBoxInchesFromTop.Text, 2)
                         TempString2 = Trim(TempString)
                         LabelNumber = TempString2
                         LabelRowNumber = 1 + (LabelNumber - 1) \ LabelColumns
@@ -445,7 +445,7 @@ Partial Public Class FormMain
                         LabelWidthInPixels = 175
                         LabelRows = 20
                         LabelsSpaceBetween = 25
-                        TempString = Left(MaskedTextBoxInchesFromTop.Text, 2)
+                        TempString = Strings.Left(MaskedTextBoxInchesFromTop.Text, 2)
                         TempString2 = Trim(TempString)
                         LabelNumber = TempString2
                         LabelColumnNumber = 1 + (LabelNumber - 1) \ LabelRows
@@ -480,7 +480,7 @@ Partial Public Class FormMain
                         LabelWidthInPixels = 265
                         LabelColumns = 3
                         LabelsSpaceBetween = 10
-                        TempString = Left(MaskedTextBoxInchesFromTop.Text, 2)
+                        TempString = Strings.Left(MaskedTextBoxInchesFromTop.Text, 2)
                         TempString2 = Trim(TempString)
                         LabelNumber = TempString2
                         LabelRowNumber = 1 + (LabelNumber - 1) \ LabelColumns
@@ -515,7 +515,7 @@ Partial Public Class FormMain
                         LabelWidthInPixels = 265
                         LabelRows = 10
                         LabelsSpaceBetween = 10
-                        TempString = Left(MaskedTextBoxInchesFromTop.Text, 2)
+                        TempString = Strings.Left(MaskedTextBoxInchesFromTop.Text, 2)
                         TempString2 = Trim(TempString)
                         LabelNumber = TempString2
                         LabelColumnNumber = 1 + (LabelNumber - 1) \ LabelRows

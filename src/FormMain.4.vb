@@ -95,7 +95,7 @@ Partial Public Class FormMain
                             LabelWidthInPixels = 175
                             LabelColumns = 4
                             LabelsSpaceBetween = 25
-                            TempString = Left(MaskedTextBoxInchesFromTop.Text, 2)
+                            TempString = Strings.Left(MaskedTextBoxInchesFromTop.Text, 2)
                             TempString2 = Trim(TempString)
                             LabelNumber = CInt(TempString2)
                             ' Across layout fills rows first. For example, label 6 with 4 columns
@@ -127,7 +127,7 @@ Partial Public Class FormMain
                             LabelColumns = 4
                             LabelRows = 20
                             LabelsSpaceBetween = 25
-                            TempString = Left(MaskedTextBoxInchesFromTop.Text, 2)
+                            TempString = Strings.Left(MaskedTextBoxInchesFromTop.Text, 2)
                             TempString2 = Trim(TempString)
                             LabelNumber = CInt(TempString2)
                             ' Down layout fills columns first. For example, label 25 with 20 rows
@@ -153,7 +153,7 @@ Partial Public Class FormMain
                             LabelWidthInPixels = 265
                             LabelColumns = 3
                             LabelsSpaceBetween = 10
-                            TempString = Left(MaskedTextBoxInchesFromTop.Text, 2)
+                            TempString = Strings.Left(MaskedTextBoxInchesFromTop.Text, 2)
                             OutputString = Trim(TempString)
                             LabelNumber = CInt(OutputString)
                             ' For example, label 7 with 3 columns gives row 3 and column 1.
@@ -181,7 +181,7 @@ Partial Public Class FormMain
                             LabelColumns = 3
                             LabelRows = 10
                             LabelsSpaceBetween = 10
-                            TempString = Left(MaskedTextBoxInchesFromTop.Text, 2)
+                            TempString = Strings.Left(MaskedTextBoxInchesFromTop.Text, 2)
                             OutputString = Trim(TempString)
                             LabelNumber = CInt(OutputString)
                             ' For example, label 14 with 10 rows gives column 2 and row 4.
@@ -333,7 +333,7 @@ Partial Public Class FormMain
                         LabelWidthInPixels = 175
                         LabelColumns = 4
                         LabelsSpaceBetween = 25
-                        TempString = Left(MaskedTextBoxInchesFromTop.Text, 2)
+                        TempString = Strings.Left(MaskedTextBoxInchesFromTop.Text, 2)
                         TempString2 = Trim(TempString)
                         LabelNumber = CInt(TempString2)
                         LabelRowNumber = 1 + (LabelNumber - 1) \ LabelColumns
@@ -358,7 +358,7 @@ Partial Public Class FormMain
                         LabelColumns = 4
                         LabelRows = 20
                         LabelsSpaceBetween = 25
-                        TempString = Left(MaskedTextBoxInchesFromTop.Text, 2)
+                        TempString = Strings.Left(MaskedTextBoxInchesFromTop.Text, 2)
                         TempString2 = Trim(TempString)
                         LabelNumber = CInt(TempString2)
                         LabelColumnNumber = 1 + (LabelNumber - 1) \ LabelRows
@@ -382,7 +382,7 @@ Partial Public Class FormMain
                         LabelWidthInPixels = 265
                         LabelColumns = 3
                         LabelsSpaceBetween = 10
-                        TempString = Left(MaskedTextBoxInchesFromTop.Text, 2)
+                        TempString = Strings.Left(MaskedTextBoxInchesFromTop.Text, 2)
                         OutputString = Trim(TempString)
                         LabelNumber = CInt(OutputString)
                         LabelRowNumber = 1 + (LabelNumber - 1) \ LabelColumns
@@ -407,7 +407,7 @@ Partial Public Class FormMain
                         LabelColumns = 3
                         LabelRows = 10
                         LabelsSpaceBetween = 10
-                        TempString = Left(MaskedTextBoxInchesFromTop.Text, 2)
+                        TempString = Strings.Left(MaskedTextBoxInchesFromTop.Text, 2)
                         OutputString = Trim(TempString)
                         LabelNumber = CInt(OutputString)
                         LabelColumnNumber = 1 + (LabelNumber - 1) \ LabelRows

@@ -1,0 +1,13 @@
+#!/usr/bin/env bash
+# Printer stand-in: the program prints through CUPS, and this sets up a CUPS queue named PDF
+# (the cups-pdf virtual printer) as the default printer. Each print job lands as a PDF in ~/PDF.
+set -e
+if ! command -v cupsd >/dev/null || [ ! -e /usr/lib/cups/backend/cups-pdf ]; then
+    apt-get update
+    DEBIAN_FRONTEND=noninteractive apt-get install -y --no-install-recommends cups printer-driver-cups-pdf
+fi
+pgrep -x cupsd >/dev/null || cupsd
+for i in $(seq 50); do lpstat -r >/dev/null 2>&1 && break; sleep 0.2; done
+ppd=$(ls /usr/share/ppd/cups-pdf/*.ppd | head -1)
+lpadmin -p PDF -E -v cups-pdf:/ -P "$ppd" -o PageSize=Letter
+lpadmin -d PDF
