@@ -512,8 +512,8 @@ Partial Public Class FormMain
 
         ' Drawing is started with the following brush
         Dim drawBrush As New SolidBrush(Drawbrushcolor)
-        ' Height, width and margins are stored in fields before SetLocationNumbersXY runs, so they
-        ' hold this page's values.
+        ' Height, width and margins are stored in fields before the position is set, so they hold
+        ' this page's values.
         FontHeightPrinter = Drawfont.GetHeight(e.Graphics)
         TextSize = TextRenderer.MeasureText(OutputString, Drawfont)
         TextWidth = TextSize.Width
@@ -523,7 +523,13 @@ Partial Public Class FormMain
         ' With the default origin, drawing starts at the printable area's corner. The hard margins
         ' are kept so positions can be measured from the paper edge.
         TopMargin = CInt(e.PageSettings.HardMarginY)
-        SetLocationNumbersXY()
+        ' Letters, which the click handlers mark by an entry that is not a number, take the odd or
+        ' even position of their character code.
+        If ValidBeginningNumberFlag = True Then
+            SetLocationNumbersXY()
+        Else
+            SetLocationLettersXY()
+        End If
         e.Graphics.DrawString(OutputString, Drawfont, drawBrush, Drawpoint)
 
     End Sub

@@ -3,17 +3,56 @@ Public Class PrintTests
 
     <Fact>
     Public Sub PrintNextPrintsTheNumberAndSteps()
+        Driver.Run(Sub(d) d.Prints(d.Main.ButtonPrintNext, "2/2", "1"))
+    End Sub
+
+    <Fact>
+    Public Sub PrintNextStepsTowardTheEndingWithin1To999999()
         Driver.Run(
             Sub(d)
-                d.Main.MaskedTextBoxInchesFromTop.Text = "01.00"
-                d.Main.RadioButtonCenterOdd.Checked = True
-                Dim jobs = Driver.Printed(Sub() d.Click(d.Main.ButtonPrintNext))
-                Assert.Equal("2", d.Main.MaskedTextBoxBeginningPageNumber.Text)
-                Assert.Single(jobs)
-                Assert.Single(jobs(0))
-                Assert.Contains("Demo 1", jobs(0)(0))
-                Assert.Equal("2", d.Main.MaskedTextBoxBeginningPageNumber.Text)
-                Assert.Equal("2", d.Main.MaskedTextBoxEndingPageNumber.Text)
+                d.Enter("5", "2")
+                d.Prints(d.Main.ButtonPrintNext, "4/2", "5")
+                d.Enter("998", "1000", "5")
+                d.Prints(d.Main.ButtonPrintNext, "1003/1003", "998")
+                d.Enter("999999", "5")
+                d.Prints(d.Main.ButtonPrintNext, "999998/5", "999999")
+                d.Enter("3", "1", "5")
+                d.Prints(d.Main.ButtonPrintNext, "1/1", "3")
+                d.Enter("999990", "999999", "20")
+                d.Prints(d.Main.ButtonPrintNext, "999999/999999", "999990")
+                d.Enter("50", "x")
+                d.Prints(d.Main.ButtonPrintNext, "51/51", "50")
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PrintAllPrintsEachNumberUpOrDownToTheEnding()
+        Driver.Run(
+            Sub(d)
+                d.Enter("1", "3")
+                d.Prints(d.Main.ButtonPrintAll, "4/4", "1", "2", "3")
+                d.Prints(d.Main.ButtonPrintAll, "5/5", "4")
+                d.Enter("5", "3")
+                d.Prints(d.Main.ButtonPrintAll, "2/2", "5", "4", "3")
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PrintAllSinglePagesKeepTheDirectionAndStepsStayWithin1To999999()
+        Driver.Run(
+            Sub(d)
+                d.Enter("4", "3")
+                d.Prints(d.Main.ButtonPrintAll, "2/2", "4", "3")
+                d.Prints(d.Main.ButtonPrintAll, "1/1", "2")
+                d.Prints(d.Main.ButtonPrintAll, "2/2", "1")
+                d.Enter("1", "5", "2")
+                d.Prints(d.Main.ButtonPrintAll, "7/7", "1", "3", "5")
+                d.Enter("999999", "999999")
+                d.Prints(d.Main.ButtonPrintAll, "999998/999998", "999999")
+                d.Enter("999998", "999999", "2")
+                d.Prints(d.Main.ButtonPrintAll, "999999/999999", "999998")
+                d.Enter("2", "1", "5")
+                d.Prints(d.Main.ButtonPrintAll, "1/1", "2")
             End Sub)
     End Sub
 
