@@ -36,4 +36,29 @@ Public Class WindowTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub HelpAndAboutOpenTheShippedPagesInTheViewer()
+        Dim record = Path.GetTempFileName()
+        Dim viewer = record & ".sh"
+        File.WriteAllText(viewer, "#!/bin/sh" & vbLf & "echo ""$1"" > " & record & vbLf)
+        Driver.Shell("chmod", "+x " & viewer)
+        Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", viewer)
+        Dim folder = Path.GetDirectoryName(GetType(FormMain).Assembly.Location)
+        Environment.CurrentDirectory = folder
+        Driver.Run(
+            Sub(d)
+                Dim items = {d.Main.EzBatesHelpToolStripMenuItem, d.Main.AboutEzBAtesToolStripMenuItem}
+                For Each page In {"ezBatesHelp.htm", "About.htm"}
+                    File.WriteAllText(record, "")
+                    d.Click(If(page = "About.htm", items(1), items(0)))
+                    Dim deadline = Now.AddSeconds(10)
+                    Do While File.ReadAllText(record) = "" AndAlso Now < deadline
+                        Threading.Thread.Sleep(100)
+                    Loop
+                    Assert.Equal(Path.Combine(folder, page), File.ReadAllText(record).Trim())
+                    Assert.True(File.Exists(Path.Combine(folder, page)))
+                Next
+            End Sub)
+    End Sub
+
 End Class
