@@ -8,6 +8,5 @@ if ! command -v cupsd >/dev/null || [ ! -e /usr/lib/cups/backend/cups-pdf ]; the
 fi
 pgrep -x cupsd >/dev/null || cupsd
 for i in $(seq 50); do lpstat -r >/dev/null 2>&1 && break; sleep 0.2; done
-ppd=$(ls /usr/share/ppd/cups-pdf/*.ppd | head -1)
-lpadmin -p PDF -E -v cups-pdf:/ -P "$ppd" -o PageSize=Letter
+lpadmin -p PDF -E -v cups-pdf:/ -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd -o PageSize=Letter
 lpadmin -d PDF
