@@ -1,6 +1,5 @@
 Imports ezbse401demo
 
-
 ''' <summary>Jobs 1, 2 and 14: the window starts, ends and opens its help pages.</summary>
 Public Class WindowTests
 
