@@ -154,16 +154,17 @@ Friend Class Driver
 
     ''' <summary>
     ''' Clicks the control with the document printing to pictures in place of the printer, and
-    ''' returns the bounds of the ink on each page, in hundredths of an inch.
+    ''' returns the bounds of the ink (of that colour, if one is given) on each page, in hundredths
+    ''' of an inch.
     ''' </summary>
-    Public Function Drawn(document As PrintDocument, item As Object) As List(Of Rectangle)
+    Public Function Drawn(document As PrintDocument, item As Object, Optional colour As Color = Nothing) As List(Of Rectangle)
         Dim preview As New PreviewPrintController()
         document.PrintController = preview
         Click(item)
-        Return preview.GetPreviewPageInfo().Select(Function(p) Ink(CType(p.Image, Bitmap))).ToList()
+        Return preview.GetPreviewPageInfo().Select(Function(p) Ink(CType(p.Image, Bitmap), colour)).ToList()
     End Function
 
-    Public Shared Function Ink(page As Bitmap, Optional colour As Color = Nothing) As Rectangle
+    Private Shared Function Ink(page As Bitmap, colour As Color) As Rectangle
         Dim data = page.LockBits(New Rectangle(Point.Empty, page.Size), ImageLockMode.ReadOnly, PixelFormat.Format32bppArgb)
         Dim pixels((data.Stride \ 4) * page.Height - 1) As Integer
         Marshal.Copy(data.Scan0, pixels, 0, pixels.Length)

@@ -10,11 +10,7 @@ Public Class OptionTests
                 d.Main.FontDialog1.Color = Color.Red
                 d.Click(d.Main.ButtonSelectFont)
                 AssertInchesFromTopFollows(1099, d.Main)
-                Dim preview As New Drawing.Printing.PreviewPrintController()
-                d.Main.PrintDocument1.PrintController = preview
-                d.Click(d.Main.ButtonPrintNext)
-                Dim red = Driver.Ink(CType(preview.GetPreviewPageInfo()(0).Image, Bitmap), Color.Red)
-                Assert.InRange(red.Height, 20, 40)
+                Assert.InRange(d.Drawn(d.Main.PrintDocument1, d.Main.ButtonPrintNext, Color.Red).Single().Height, 20, 40)
             End Sub)
     End Sub
 
