@@ -55,6 +55,8 @@ Partial Public Class FormMain
         'read page number increment and test for valid number
         Try
             PageNumberIncrement = CInt(MaskedTextBoxPageNumberIncrement.Text)
+            ' A step below 1 never gets past the ending value, so it is refused like unreadable text.
+            If PageNumberIncrement < 1 Then Throw New OverflowException()
         Catch ex As Exception
             MessageBox.Show("ERROR - Invalid Data - Page Number Increment", "ezBates", MessageBoxButtons.OK, _
                         MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, _
@@ -223,7 +225,8 @@ Partial Public Class FormMain
                                     ' PrintDocument1 handler only measures and draws it.
                                     SetOutputString()
                                     PrintDocument1.Print()
-                                    ' The counter bounces between 1 and 999999. For example, with
+                                    ' The counter bounces between 1 and 999999, and a step that
+                                    ' would pass either one stops on it. For example, with
                                     ' increment 1 at 999999, the direction reverses and the next
                                     ' value is 999998.
                                     If IncreaseNumberFlag = True Then
@@ -241,6 +244,8 @@ Partial Public Class FormMain
                                             BeginningPageNumber += PageNumberIncrement
                                         End If
                                     End If
+                                    If BeginningPageNumber > 999999 Then BeginningPageNumber = 999999
+                                    If BeginningPageNumber < 1 Then BeginningPageNumber = 1
                                     TempString = Str(BeginningPageNumber)
                                     TempString2 = Trim(TempString)
                                     MaskedTextBoxBeginningPageNumber.Text = TempString2
@@ -422,6 +427,11 @@ Partial Public Class FormMain
                     MaskedTextBoxInchesFromTop.Text = InchesFromTopAsString
                     TempString = Str(LabelNumber)
                     FormLargeLabelsNumberedDown.MaskedTextBox1.Text = Trim(TempString)
+                ElseIf Not IsNumeric(MaskedTextBoxInchesFromTop.Text) Then
+                    'if inches from the top is not a valid number then warn and abort
+                    MessageBox.Show("ERROR - Invalid Data - Inches From Top", "ezBates", MessageBoxButtons.OK, _
+                                MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, _
+                                MessageBoxOptions.DefaultDesktopOnly)
                 ElseIf BeginningPageLetterAsInteger = EndingPageLetterAsInteger Then
                     'if beginning page and ending page are equal then
                     'set document to PrintDocument1
@@ -433,7 +443,8 @@ Partial Public Class FormMain
                     If (result = DialogResult.OK) Then
                         SetOutputStringLetters()
                         PrintDocument1.Print()
-                        ' The letter bounces within its own case range. For example, "Z" while
+                        ' The letter bounces within its own case range, and a step that would
+                        ' leave it stops on the first or last letter. For example, "Z" while
                         ' increasing reverses direction and gives "Y".
                         Select Case BeginningPageLetterAsInteger
                             Case 65 To 90
@@ -452,6 +463,8 @@ Partial Public Class FormMain
                                         BeginningPageLetterAsInteger += PageNumberIncrement
                                     End If
                                 End If
+                                If BeginningPageLetterAsInteger > 90 Then BeginningPageLetterAsInteger = 90
+                                If BeginningPageLetterAsInteger < 65 Then BeginningPageLetterAsInteger = 65
                             Case 97 To 122
                                 If IncreaseNumberFlag = True Then
                                     If BeginningPageLetterAsInteger < 122 Then
@@ -468,6 +481,8 @@ Partial Public Class FormMain
                                         BeginningPageLetterAsInteger += PageNumberIncrement
                                     End If
                                 End If
+                                If BeginningPageLetterAsInteger > 122 Then BeginningPageLetterAsInteger = 122
+                                If BeginningPageLetterAsInteger < 97 Then BeginningPageLetterAsInteger = 97
                         End Select
                         ' The new letter goes into both fields, so the next click again prints a
                         ' single page.
@@ -531,6 +546,7 @@ Partial Public Class FormMain
             SetLocationLettersXY()
         End If
         e.Graphics.DrawString(OutputString, Drawfont, drawBrush, Drawpoint)
+        drawBrush.Dispose()
 
     End Sub
 
@@ -576,6 +592,7 @@ Partial Public Class FormMain
         Else
             e.HasMorePages = True
         End If
+        drawBrush.Dispose()
     End Sub
 
    
@@ -632,6 +649,7 @@ Partial Public Class FormMain
         TempString = Str(EndingPageNumber)
         EndingPageNumberAsString = Trim(TempString)
         MaskedTextBoxEndingPageNumber.Text = EndingPageNumberAsString
+        drawBrush.Dispose()
 
     End Sub
 

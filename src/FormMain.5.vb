@@ -161,6 +161,7 @@ Partial Public Class FormMain
             End If
 
         End If
+        Drawbrush.Dispose()
     End Sub
     'PrintDocument10
     'Prints page numbers on labels down the rows, increasing or decreasing by the page number increment.
@@ -287,6 +288,7 @@ Partial Public Class FormMain
             End If
 
         End If
+        Drawbrush.Dispose()
     End Sub
 
     'PrintDocument5
@@ -322,6 +324,7 @@ Partial Public Class FormMain
             ' True asks for another page event, which prints the next label.
             e.HasMorePages = True
         End If
+        Drawbrush.Dispose()
     End Sub
 
     'PrintDocument6
@@ -429,6 +432,7 @@ Partial Public Class FormMain
         If LabelNumber > LabelsPerPage Then
             LabelNumber = 1
         End If
+        Drawbrush.Dispose()
     End Sub
 
     'PrintDocument7
@@ -470,6 +474,7 @@ Partial Public Class FormMain
             ' True asks for another page event, which prints the next letter.
             e.HasMorePages = True
         End If
+        Drawbrush.Dispose()
     End Sub
 
     'PrintDocument8
@@ -508,6 +513,7 @@ Partial Public Class FormMain
         Else
             e.HasMorePages = True
         End If
+        Drawbrush.Dispose()
     End Sub
 #End Region
 End Class

@@ -101,7 +101,7 @@ Partial Public Class FormMain
 
                             MaskedTextBoxBeginningPageNumber.Text = Chr(BeginningPageLetterAsInteger)
 
-                            IncreaseNumberFlag = False
+                            IncreaseNumberFlag = True
 
                         Else
 
@@ -145,7 +145,7 @@ Partial Public Class FormMain
 
                             MaskedTextBoxBeginningPageNumber.Text = Chr(BeginningPageLetterAsInteger)
 
-                            IncreaseNumberFlag = False
+                            IncreaseNumberFlag = True
 
                         Else
 
@@ -379,6 +379,7 @@ Partial Public Class FormMain
             End If
 
         End If
+        DrawbrushLetter.Dispose()
 
     End Sub
 
@@ -455,7 +456,7 @@ Partial Public Class FormMain
 
                             MaskedTextBoxBeginningPageNumber.Text = Chr(BeginningPageLetterAsInteger)
 
-                            IncreaseNumberFlag = False
+                            IncreaseNumberFlag = True
 
                         Else
 
@@ -499,7 +500,7 @@ Partial Public Class FormMain
 
                             MaskedTextBoxBeginningPageNumber.Text = Chr(BeginningPageLetterAsInteger)
 
-                            IncreaseNumberFlag = False
+                            IncreaseNumberFlag = True
 
                         Else
 
@@ -708,6 +709,7 @@ Partial Public Class FormMain
             End If
 
         End If
+        DrawbrushLetter.Dispose()
 
     End Sub
 

@@ -53,8 +53,9 @@ Friend Class Driver
                 End Try
             End Sub)
         worker.SetApartmentState(ApartmentState.STA)
+        worker.IsBackground = True
         worker.Start()
-        worker.Join()
+        Assert.True(worker.Join(TimeSpan.FromMinutes(2)), "The program did not finish.")
         If failure IsNot Nothing Then failure.Throw()
     End Sub
 

@@ -1,4 +1,7 @@
-''' <summary>The error paths: each entry that does not convert stops the job with its message.</summary>
+''' <summary>
+''' The error paths: each entry that does not convert, and a step below 1 for Print All, stops the
+''' job with its message.
+''' </summary>
 Public Class ErrorTests
 
     <Fact>
@@ -10,11 +13,13 @@ Public Class ErrorTests
                                ({"", "1", "1", "01.00", "All", "Beginning Page Number/Letter"}),
                                ({"1", "1", "", "01.00", "Next", "Page Number Increment"}),
                                ({"a", "b", "", "01.00", "All", "Page Number Increment"}),
+                               ({"1", "3", "0", "01.00", "All", "Page Number Increment"}),
                                ({"1", "x", "1", "01.00", "All", "Ending Page Number"}),
                                ({"a", "5", "1", "01.00", "All", "Ending Page Letter"}),
                                ({"1", "1", "1", "", "Next", "Inches From Top"}),
                                ({"a", "a", "1", "", "Next", "Inches From Top"}),
-                               ({"1", "3", "1", "", "All", "Inches From Top"})}
+                               ({"1", "3", "1", "", "All", "Inches From Top"}),
+                               ({"a", "c", "1", "", "All", "Inches From Top"})}
                     d.Enter(c(0), c(1), c(2))
                     m.MaskedTextBoxInchesFromTop.Text = c(3)
                     d.Messages.Clear()
