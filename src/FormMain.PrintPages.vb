@@ -9,7 +9,6 @@ Partial Public Class FormMain
     'PrintDocument4
     'Prints page numbers on labels across the columns, increasing or decreasing by the page number increment.
     Private Sub PrintDocument4_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument4.PrintPage
-        Dim NumberLettersFlag As Boolean = True
         Dim Drawbrush As SolidBrush = New SolidBrush(Drawbrushcolor)
         FontHeightPrinter = Drawfont.GetHeight(e.Graphics)
         LeftMargin = CInt(e.PageSettings.HardMarginX)
@@ -40,8 +39,7 @@ Partial Public Class FormMain
                     Else
                         BeginningPageNumber = BeginningPageNumber - PageNumberIncrement
                     End If
-                ' NumberLettersFlag is always True here, so this case is the increasing direction.
-                Case Is = NumberLettersFlag
+                Case Is = True
                     If (BeginningPageNumber + PageNumberIncrement) > 999999 Then
                         BeginningPageNumber = 999999
                         IncreaseNumberFlag = False
@@ -166,7 +164,6 @@ Partial Public Class FormMain
     'PrintDocument10
     'Prints page numbers on labels down the rows, increasing or decreasing by the page number increment.
     Private Sub PrintDocument10_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument10.PrintPage
-        Dim NumberLettersFlag As Boolean = True
         Dim Drawbrush As SolidBrush = New SolidBrush(Drawbrushcolor)
         FontHeightPrinter = Drawfont.GetHeight(e.Graphics)
         LeftMargin = CInt(e.PageSettings.HardMarginX)
@@ -186,7 +183,7 @@ Partial Public Class FormMain
                     Else
                         BeginningPageNumber = BeginningPageNumber - PageNumberIncrement
                     End If
-                Case Is = NumberLettersFlag
+                Case Is = True
                     If (BeginningPageNumber + PageNumberIncrement) > 999999 Then
                         BeginningPageNumber = 999999
                         IncreaseNumberFlag = False
@@ -331,7 +328,6 @@ Partial Public Class FormMain
     'Prints one letter, then increases or decreases it by the page number increment.
     Private Sub PrintDocument6_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument6.PrintPage
         'PrintPageEventArgs includes graphics and margins
-        Dim NumberLettersFlag As Boolean = True
         Dim Drawbrush As SolidBrush = New SolidBrush(Drawbrushcolor)
         FontHeightPrinter = Drawfont.GetHeight(e.Graphics)
         ' OutputString is measured and drawn exactly as it stands, because this handler does not
@@ -394,7 +390,7 @@ Partial Public Class FormMain
                             If BeginningPageLetterAsInteger < EndingPageLetterAsInteger Then
                                 MaskedTextBoxEndingPageNumber.Text = MaskedTextBoxBeginningPageNumber.Text
                             End If
-                        Case Is = NumberLettersFlag
+                        Case Is = True
                             If BeginningPageLetterAsInteger > EndingPageLetterAsInteger Then
                                 MaskedTextBoxEndingPageNumber.Text = MaskedTextBoxBeginningPageNumber.Text
                             End If
@@ -420,7 +416,7 @@ Partial Public Class FormMain
                             If BeginningPageLetterAsInteger < EndingPageLetterAsInteger Then
                                 MaskedTextBoxEndingPageNumber.Text = MaskedTextBoxBeginningPageNumber.Text
                             End If
-                        Case Is = NumberLettersFlag
+                        Case Is = True
                             If BeginningPageLetterAsInteger > EndingPageLetterAsInteger Then
                                 MaskedTextBoxEndingPageNumber.Text = MaskedTextBoxBeginningPageNumber.Text
                             End If
