@@ -156,8 +156,8 @@ Partial Public Class FormMain
                             LabelColumns = 3
                             LabelsSpaceBetween = 10
                             TempString = Strings.Left(MaskedTextBoxInchesFromTop.Text, 2)
-                            OutputString = Trim(TempString)
-                            LabelNumber = CInt(OutputString)
+                            TempString2 = Trim(TempString)
+                            LabelNumber = CInt(TempString2)
                             ' For example, label 7 with 3 columns gives row 3 and column 1.
                             LabelRowNumber = 1 + (LabelNumber - 1) \ LabelColumns
                             LabelColumnNumber = LabelNumber - (LabelRowNumber - 1) * LabelColumns
@@ -184,8 +184,8 @@ Partial Public Class FormMain
                             LabelRows = 10
                             LabelsSpaceBetween = 10
                             TempString = Strings.Left(MaskedTextBoxInchesFromTop.Text, 2)
-                            OutputString = Trim(TempString)
-                            LabelNumber = CInt(OutputString)
+                            TempString2 = Trim(TempString)
+                            LabelNumber = CInt(TempString2)
                             ' For example, label 14 with 10 rows gives column 2 and row 4.
                             LabelColumnNumber = 1 + (LabelNumber - 1) \ LabelRows
                             LabelRowNumber = LabelNumber - (LabelColumnNumber - 1) * LabelRows
@@ -388,8 +388,8 @@ Partial Public Class FormMain
                         LabelColumns = 3
                         LabelsSpaceBetween = 10
                         TempString = Strings.Left(MaskedTextBoxInchesFromTop.Text, 2)
-                        OutputString = Trim(TempString)
-                        LabelNumber = CInt(OutputString)
+                        TempString2 = Trim(TempString)
+                        LabelNumber = CInt(TempString2)
                         LabelRowNumber = 1 + (LabelNumber - 1) \ LabelColumns
                         LabelColumnNumber = LabelNumber - (LabelRowNumber - 1) * LabelColumns
                         PrintDialog1.Document = PrintDocument11
@@ -413,8 +413,8 @@ Partial Public Class FormMain
                         LabelRows = 10
                         LabelsSpaceBetween = 10
                         TempString = Strings.Left(MaskedTextBoxInchesFromTop.Text, 2)
-                        OutputString = Trim(TempString)
-                        LabelNumber = CInt(OutputString)
+                        TempString2 = Trim(TempString)
+                        LabelNumber = CInt(TempString2)
                         LabelColumnNumber = 1 + (LabelNumber - 1) \ LabelRows
                         LabelRowNumber = LabelNumber - (LabelColumnNumber - 1) * LabelRows
                         PrintDialog1.Document = PrintDocument9
